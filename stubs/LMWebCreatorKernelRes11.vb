@@ -13,12 +13,19 @@ Namespace LMWebCreatorKernelRes11
             m_object.GetKernel(m_kernel)
         End Sub
 
+        ' An edit of the sheet is undoable and re-places the floating boxes, as in the host.
+        Private Sub Change(Of T)(ByRef field As T, ByVal value As T)
+            m_kernel.PushUndoModifyObject(m_object, True)
+            field = value
+            m_kernel.PlaceFloatingBoxs()
+        End Sub
+
         Public Overridable Property Padding() As Integer
             Get
                 Return m_object.padding
             End Get
             Set(ByVal Value As Integer)
-                m_object.padding = Value
+                Change(m_object.padding, Value)
             End Set
         End Property
 
@@ -27,7 +34,7 @@ Namespace LMWebCreatorKernelRes11
                 Return m_object.padding_left
             End Get
             Set(ByVal Value As Integer)
-                m_object.padding_left = Value
+                Change(m_object.padding_left, Value)
             End Set
         End Property
 
@@ -36,7 +43,7 @@ Namespace LMWebCreatorKernelRes11
                 Return m_object.padding_top
             End Get
             Set(ByVal Value As Integer)
-                m_object.padding_top = Value
+                Change(m_object.padding_top, Value)
             End Set
         End Property
 
@@ -45,7 +52,7 @@ Namespace LMWebCreatorKernelRes11
                 Return m_object.padding_right
             End Get
             Set(ByVal Value As Integer)
-                m_object.padding_right = Value
+                Change(m_object.padding_right, Value)
             End Set
         End Property
 
@@ -54,7 +61,7 @@ Namespace LMWebCreatorKernelRes11
                 Return m_object.padding_bottom
             End Get
             Set(ByVal Value As Integer)
-                m_object.padding_bottom = Value
+                Change(m_object.padding_bottom, Value)
             End Set
         End Property
 
@@ -63,7 +70,7 @@ Namespace LMWebCreatorKernelRes11
                 Return m_object.childs_align
             End Get
             Set(ByVal Value As String)
-                m_object.childs_align = Value
+                Change(m_object.childs_align, Value)
             End Set
         End Property
 
