@@ -13,7 +13,7 @@ Namespace LMWebCreatorKernelRes11
             m_object.GetKernel(m_kernel)
         End Sub
 
-        ' An edit of the sheet is undoable and re-places the floating boxes, as in the host.
+        ' An edit of the sheet pushes an undo entry and re-places the floating boxes.
         Private Sub Change(Of T)(ByRef field As T, ByVal value As T)
             m_kernel.PushUndoModifyObject(m_object, True)
             field = value
