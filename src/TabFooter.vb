@@ -133,7 +133,7 @@ Public Class TabFooter
 
     End Sub
 
-    Private Sub UcLibBodyGradientColor1_SettingChanged() Handles UcLibBackgroundColor1.SettingChanged
+    Private Sub UcLibBackgroundColor1_SettingChanged() Handles UcLibBackgroundColor1.SettingChanged
         If Not Me.m_blnInitDone Then Exit Sub
 
         ' The undo entry is pushed before the footer field changes.
@@ -142,7 +142,7 @@ Public Class TabFooter
         m_kernel.ReflectPropertyChange(m_objwrp.objectname)
     End Sub
 
-    Private Sub UcLibBodyGradientColor2_SettingChanged() Handles UcLibBackgroundColor2.SettingChanged
+    Private Sub UcLibBackgroundColor2_SettingChanged() Handles UcLibBackgroundColor2.SettingChanged
         If Not Me.m_blnInitDone Then Exit Sub
 
         m_kernel.PushUndoModifyObject(m_objwrp, False)
