@@ -26,11 +26,9 @@ Public Class FooterPropertyClass
             Return m_object.autoheight
         End Get
         Set(ByVal Value As Boolean)
-            Dim tmpPreviewName As String
-            tmpPreviewName = m_object.objectname
             ' The undo entry is pushed with the current value before the assignment. It is
             ' recorded even if the assignment below throws.
-            m_kernel.PushUndoPropertyBoolean(tmpPreviewName, "autoheight", m_object.autoheight, True)
+            m_kernel.PushUndoPropertyBoolean(m_object.objectname, "autoheight", m_object.autoheight, True)
             ' Errors from the assignment or the re-layout are swallowed, so this setter never
             ' throws back to the property grid.
             Try
@@ -52,9 +50,7 @@ Public Class FooterPropertyClass
             Return m_object.min_height
         End Get
         Set(ByVal Value As String)
-            Dim tmpPreviewName As String
-            tmpPreviewName = m_object.objectname
-            m_kernel.PushUndoPropertyLong(tmpPreviewName, "min_height", m_object.min_height, True)
+            m_kernel.PushUndoPropertyLong(m_object.objectname, "min_height", m_object.min_height, True)
             Try
                 m_object.min_height = Value
                 m_kernel.PlaceFloatingBoxs()
